@@ -16,28 +16,28 @@ Public Class Mainform
         ' This uses the same integer centring vertically. A 1080-pixel-high screen and a
         ' 271-pixel-high form give Top = 404.
         Me.Top = (Screen.PrimaryScreen.Bounds.Height - Me.Height) \ 2
-        ' This must run before any search, since getstr reads namesi and Load runs before the user
+        ' This must run before any search, since ShowMatches reads namesi and Load runs before the user
         ' can type. The argument is the placeholder text that the copy handlers look for, not a
         ' count.
-        na("num")
+        FillNames("num")
     End Sub
 
     ''' <summary>
     ''' The bound 542 gives slots 0 to 542. Slot 0 is never filled and every loop starts at 1.
-    ''' Adding an entry means raising this bound, the loop end in na and the loop end in getstr
+    ''' Adding an entry means raising this bound, the loop end in FillNames and the loop end in ShowMatches
     ''' together.
     ''' </summary>
     Dim namesi(542) As String '用于存放所有名称，中文和英文
     Dim num As Integer
     ''' <summary>
-    ''' na fills namesi with one entry per spawnable thing, as fields split by |. Field 0 is the
+    ''' FillNames fills namesi with one entry per spawnable thing, as fields split by |. Field 0 is the
     ''' category (pinyin then Chinese), field 1 the Chinese name, field 2 the command with the num
     ''' placeholder. The loop at the end appends the pinyin of the whole entry, with spaces removed,
     ''' after one more |, so pinyin typed without spaces can match. Names and commands must not
-    ''' contain |, or the Split in getstr would no longer find the name and command at positions 1
+    ''' contain |, or the Split in ShowMatches would no longer find the name and command at positions 1
     ''' and 2.
     ''' </summary>
-    Sub na(num As String)
+    Sub FillNames(num As String)
         'http://www.dstwiki.com/wiki/Food#Dragonfruit
         '材料
         namesi(1) = "cailiao材料|草|c_give(""cutgrass""," & num & ")" '这里是拼音部分
@@ -617,7 +617,7 @@ Public Class Mainform
     Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox1.TextChanged
         Try
             '传实参
-            getstr(TextBox1.Text)
+            ShowMatches(TextBox1.Text)
         Catch ex As Exception
         End Try
     End Sub
@@ -657,7 +657,7 @@ Public Class Mainform
     End Sub
 
     ''' <summary>
-    ''' Setting the text raises TextChanged, and getstr with an empty string clears the result grid.
+    ''' Setting the text raises TextChanged, and ShowMatches with an empty string clears the result grid.
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Try
@@ -668,21 +668,21 @@ Public Class Mainform
     End Sub
 
     '这里是函数，传入文本，返回一个值
-    Function getstr(namesstr As String) As String
+    Function ShowMatches(searchText As String) As String
         ' Clearing first means each call rebuilds the list from scratch. For empty text the grid
         ' is left empty, which the clear button relies on.
         D1.Rows.Clear()
         ' An empty search shows nothing rather than all 542 entries.
-        If namesstr = "" Then Return ""
+        If searchText = "" Then Return ""
         Dim number As Integer = 0
-        ' This is a linear scan in table order, so results come out group by group in the order na
+        ' This is a linear scan in table order, so results come out group by group in the order FillNames
         ' listed them.
         For i = 1 To 542
             ' InStr gives the 1-based position of the typed text, or 0 when it is absent, and any
             ' nonzero result counts as True. The match runs over the whole entry: category, name,
             ' command and pinyin. So typing an English id such as cutgrass finds its row, while
             ' typing num or c_give matches all 542 rows.
-            If InStr(namesi(i), namesstr) Then
+            If InStr(namesi(i), searchText) Then
                 ' number counts the rows added since the Clear, so it is the index of the row
                 ' Rows.Add just appended.
                 D1.Rows.Add()
