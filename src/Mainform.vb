@@ -634,7 +634,7 @@ Public Class Mainform
             ' contain those three letters. With a quantity of 5, the row for 草 copies
             ' c_give("cutgrass",5). Cells(1).Value is an Object, so Replace is bound at run time
             ' and the Decimal quantity is turned into text there.
-            My.Computer.Clipboard.SetData(DataFormats.Text.ToString, D1.Rows(e.RowIndex).Cells(1).Value.replace("num", NumericUpDown1.Value))
+            My.Computer.Clipboard.SetData(DataFormats.Text, D1.Rows(e.RowIndex).Cells(1).Value.replace("num", NumericUpDown1.Value))
         Catch ex As Exception
 
         End Try
@@ -650,7 +650,7 @@ Public Class Mainform
             ' Changing the quantity re-copies the current row's command, so the clipboard follows
             ' the spinner without another click. With an empty grid CurrentRow is Nothing, the
             ' line throws, and nothing is copied.
-            My.Computer.Clipboard.SetData(DataFormats.Text.ToString, D1.Rows(D1.CurrentRow.Index).Cells(1).Value.replace("num", NumericUpDown1.Value))
+            My.Computer.Clipboard.SetData(DataFormats.Text, D1.Rows(D1.CurrentRow.Index).Cells(1).Value.replace("num", NumericUpDown1.Value))
         Catch ex As Exception
 
         End Try
