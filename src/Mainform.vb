@@ -10,7 +10,7 @@ Public Class Mainform
     ''' Places the form and builds the search table once at start-up. The table is never rebuilt
     ''' afterwards.
     ''' </summary>
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Mainform_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         '窗体默认位置屏幕居中显示
         Me.Left = (Screen.PrimaryScreen.Bounds.Width - Me.Width) \ 2
         ' This uses the same integer centring vertically. A 1080-pixel-high screen and a
